@@ -143,10 +143,10 @@ Public Class Form1
                             Dim ID_Punto_di_vendita As Guid = DirectCast(oDsEven.Tables(0).Rows(0).Item("id_Pdv"), Guid)
                             TextEdit1.Text = ID_Punto_di_vendita.ToString
                             Dim checkGuid As Guid = Guid.NewGuid
-                            ' Opens in append mode, while Form1_Load reads only the first line.
-                            ' The file is written before the update below, so it stays written
-                            ' even if the update fails.
-                            Using scrittore As IO.StreamWriter = My.Computer.FileSystem.OpenTextFileWriter(chiaveRegEditor, True)
+                            ' Written anew, so that the id stands in the first line, which
+                            ' Form1_Load reads. The file is written before the update below, so it
+                            ' stays written even if the update fails.
+                            Using scrittore As IO.StreamWriter = My.Computer.FileSystem.OpenTextFileWriter(chiaveRegEditor, False)
                                 scrittore.WriteLine(ID_Punto_di_vendita.ToString)
                                 scrittore.Close()
                             End Using
