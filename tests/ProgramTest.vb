@@ -13,6 +13,12 @@ Public MustInherit Class ProgramTest
         Next
     End Sub
 
+    ''' <summary>Presses the upgrade button on the database; returns the messages shown.</summary>
+    Protected Shared Function Upgrade(form As Form1, database As String) As List(Of String)
+        form.ButtonEdit1.Text = database
+        Return Messages(Sub() form.SimpleButton2.PerformClick())
+    End Function
+
     ''' <summary>A new database made from stubs/schema.sql, holding these points of sale.</summary>
     Protected Shared Function NewDatabase(ParamArray points As Guid()) As String
         Dim file = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString() & ".mdb")

@@ -2,12 +2,6 @@
 Public Class UpgradeTests
     Inherits ProgramTest
 
-    ''' <summary>Presses the upgrade button on the database; returns the messages shown.</summary>
-    Private Shared Function Upgrade(form As Form1, database As String) As List(Of String)
-        form.ButtonEdit1.Text = database
-        Return Messages(Sub() form.SimpleButton2.PerformClick())
-    End Function
-
     <Fact>
     Public Sub UpgradesTheDatabaseAndRecordsItsPointOfSale()
         Dim first = Guid.NewGuid()
