@@ -19,7 +19,7 @@ Friend Module Dialogs
     Friend Function Messages(job As Action) As List(Of String)
         Dim shown As New List(Of String)
         Answering(Sub(box)
-                      shown.Add(box.Text & ": " & If(Field(box, "msgbox_text"), String.Join(" ", box.Controls.Cast(Of Control)().Select(Function(c) c.Text))).ToString())
+                      shown.Add(box.Text & ": " & Field(box, "msgbox_text").ToString())
                       box.Close()
                   End Sub, job)
         Return shown
@@ -27,6 +27,6 @@ Friend Module Dialogs
 
     ''' <summary>A private field of a Mono dialog form, the only place that holds what it shows.</summary>
     Friend Function Field(dialog As Form, name As String) As Object
-        Return dialog.GetType().GetField(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)?.GetValue(dialog)
+        Return dialog.GetType().GetField(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(dialog)
     End Function
 End Module
