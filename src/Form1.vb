@@ -57,8 +57,7 @@ Public Class Form1
                         LookUpEdit1.Properties.DataSource = Me.esiste_file_PDV.Tables(0)
                         LookUpEdit1.Properties.DisplayMember = "Descrizione"
                         ' EditValue becomes the id_Pdv of the chosen row. If nothing is chosen it
-                        ' is Nothing, which String.Format renders as an empty string in
-                        ' SimpleButton1.
+                        ' is Nothing, and SimpleButton1 runs no command.
                         LookUpEdit1.Properties.ValueMember = "id_Pdv"
                     End Using
                 End Using
@@ -171,6 +170,11 @@ Public Class Form1
     End Sub
 
     Private Sub SimpleButton1_Click(sender As Object, e As EventArgs) Handles SimpleButton1.Click
+        ' With no point of sale chosen, no command runs.
+        If LookUpEdit1.EditValue Is Nothing Then
+            DevExpress.XtraEditors.XtraMessageBox.Show(My.Resources.msgNessunPdvScelto)
+            Exit Sub
+        End If
         Using conPdv As New OleDb.OleDbConnection(StringConnectionPdvNuovoCostruzioneStringaConnessiona())
             conPdv.Open()
             ' Generated once, so all five commands below refer to the same value.
@@ -219,8 +223,8 @@ Public Class Form1
                 End If
             End Using
         End Using
-        ' Shown even after a row-count error above. It is skipped only when the first command
-        ' aborts.
+        ' Shown even after a row-count error above. It is skipped only when no point of sale is
+        ' chosen or the first command aborts.
         DevExpress.XtraEditors.XtraMessageBox.Show(My.Resources.msgOperazioneCompletata, My.Resources.titoloOperazioneCompletata,
                                                    MessageBoxButtons.OK, MessageBoxIcon.Information)
     End Sub

@@ -22,10 +22,10 @@ Public Class SwapTests
         Next
     End Sub
 
-    ''' <summary>Opens the tab, chooses the point of sale in the list and presses the button; returns the messages shown.</summary>
+    ''' <summary>Opens the tab, chooses the point of sale in the list (none for Guid.Empty) and presses the button; returns the messages shown.</summary>
     Private Shared Function Swap(form As Form1, point As Guid) As List(Of String)
         form.LayoutControl1.Controls.OfType(Of TabControl)().Single().SelectedTab = DirectCast(form.SimpleButton1.Parent, TabPage)
-        form.LookUpEdit1.Controls.OfType(Of ComboBox)().Single().SelectedValue = point
+        If point <> Guid.Empty Then form.LookUpEdit1.Controls.OfType(Of ComboBox)().Single().SelectedValue = point
         Return Messages(Sub() form.SimpleButton1.PerformClick())
     End Function
 
@@ -71,5 +71,16 @@ Public Class SwapTests
         End Using
         Assert.Equal("Stampante " & chosen.ToString(), SettingsOf(current))
         Assert.Equal("", SettingsOf(chosen))
+    End Sub
+
+    <Fact>
+    Public Sub WithNoPointOfSaleChosenNothingIsSwapped()
+        Prepare()
+        Using form As New Form1()
+            form.Show()
+            Assert.Equal({": " & NegozioFacile_2_Sede_Modifica_Termid.My.Resources.msgNessunPdvScelto}, Swap(form, Guid.Empty))
+        End Using
+        Assert.Equal("Stampante " & current.ToString(), SettingsOf(current))
+        Assert.Equal("3", Sql(local, "SELECT count(*) FROM PuntoDiVendita;"))
     End Sub
 End Class

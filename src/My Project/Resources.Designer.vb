@@ -33,6 +33,12 @@ Namespace My.Resources
             End Get
         End Property
 
+        Friend ReadOnly Property msgNessunPdvScelto As String
+            Get
+                Return ResourceManager.GetString("msgNessunPdvScelto")
+            End Get
+        End Property
+
         Friend ReadOnly Property msgOperazioneCompletata As String
             Get
                 Return ResourceManager.GetString("msgOperazioneCompletata")
