@@ -61,6 +61,10 @@ Public Class Form1
                         LookUpEdit1.Properties.ValueMember = "id_Pdv"
                     End Using
                 End Using
+            Catch ex As Exception
+                With New synoTro.clsErrorHandler("Errore apertura database", ex, "")
+                    .handleError(True)
+                End With
             Finally
                 sql_PDV.Dispose()
             End Try
@@ -123,7 +127,14 @@ Public Class Form1
         Dim strConn As String = String.Format(My.Resources.providerJetOleDb4, ButtonEdit1.Text, currentId)
 
         Using sqlDBcat As New OleDb.OleDbConnection With {.ConnectionString = strConn}
-            sqlDBcat.Open()
+            Try
+                sqlDBcat.Open()
+            Catch ex As Exception
+                With New synoTro.clsErrorHandler("Errore apertura database", ex, "")
+                    .handleError(True)
+                End With
+                Exit Sub
+            End Try
             Dim ind_ScC As Boolean = EseguiQuerySqlAlterTable(sqlDBcat)
             ' The error has already been reported by the handler, so there is nothing more to
             ' show.

@@ -83,4 +83,16 @@ Public Class SwapTests
         Assert.Equal("Stampante " & current.ToString(), SettingsOf(current))
         Assert.Equal("3", Sql(local, "SELECT count(*) FROM PuntoDiVendita;"))
     End Sub
+
+    <Fact>
+    Public Sub WithoutTheLocalDatabaseLoadShowsTheErrorAndTheWindow()
+        Using form As New Form1()
+            form.Show()
+            Upgrade(form, NewDatabase(current))
+        End Using
+        Using form As New Form1()
+            Assert.StartsWith("Errore apertura database: ", Messages(Sub() form.Show()).Single())
+            Assert.True(form.Visible)
+        End Using
+    End Sub
 End Class

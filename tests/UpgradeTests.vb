@@ -42,4 +42,13 @@ Public Class UpgradeTests
             Assert.Null(SettingsFile())
         End Using
     End Sub
+
+    <Fact>
+    Public Sub AMissingFileShowsTheError()
+        Using form As New Form1()
+            form.Show()
+            Assert.StartsWith("Errore apertura database: ", Upgrade(form, IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString() & ".mdb")).Single())
+            Assert.Null(SettingsFile())
+        End Using
+    End Sub
 End Class
