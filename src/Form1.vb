@@ -9,15 +9,15 @@ Public Class Form1
         DevExpress.Skins.SkinManager.EnableFormSkins()
     End Sub
 
-    Private chiaveRegEditor As String
-    Private esiste_file_PDV As DataSet
+    Private percorsoFileIni As String
+    Private puntiDiVendita As DataSet
     Private id_Pdv As Guid = Guid.Empty
 
     Public Sub New()
         InitializeComponent()
         ' Settings file path: ApplicationData\NegozioFacile\<application
         ' title>\<appCfg.identificativo>.ini. Form1_Load reads it and SimpleButton2 writes it.
-        chiaveRegEditor = System.IO.Path.Combine(PathFileIni(), appCfg.identificativo & ".ini")
+        percorsoFileIni = System.IO.Path.Combine(PathFileIni(), appCfg.identificativo & ".ini")
     End Sub
 
     ''' <summary>
@@ -25,20 +25,20 @@ Public Class Form1
     ''' missing directory.
     ''' </summary>
     Private Shared Function PathFileIni() As String
-        Dim fileIni As String = System.IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData), "NegozioFacile",
-                                                         My.Application.Info.Title)
-        If Not System.IO.Directory.Exists(fileIni) Then
-            System.IO.Directory.CreateDirectory(fileIni)
+        Dim cartellaIni As String = System.IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData), "NegozioFacile",
+                                                             My.Application.Info.Title)
+        If Not System.IO.Directory.Exists(cartellaIni) Then
+            System.IO.Directory.CreateDirectory(cartellaIni)
         End If
-        Return fileIni
+        Return cartellaIni
     End Function
 
     Private Sub Form1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' The second tab is shown only when the settings file exists. Otherwise id_Pdv stays
         ' Guid.Empty and SimpleButton1 cannot be reached.
-        If IO.File.Exists(chiaveRegEditor) Then
+        If IO.File.Exists(percorsoFileIni) Then
             LayoutControlGroup3.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Always
-            Using lettore As System.IO.StreamReader = My.Computer.FileSystem.OpenTextFileReader(chiaveRegEditor)
+            Using lettore As System.IO.StreamReader = My.Computer.FileSystem.OpenTextFileReader(percorsoFileIni)
                 TextEdit3.Text = lettore.ReadLine
                 ' Only the first line is read. An empty file or a non-GUID first line makes New
                 ' Guid throw, and Load does not catch it.
@@ -52,9 +52,9 @@ Public Class Form1
                 Using sql_SELECT = New OleDb.OleDbCommand(My.Resources.pdvSqlCheck, sql_PDV)
 
                     Using sqlDA = New OleDb.OleDbDataAdapter(sql_SELECT)
-                        Me.esiste_file_PDV = New DataSet()
-                        sqlDA.Fill(esiste_file_PDV, "PuntoDiVendita")
-                        LookUpEdit1.Properties.DataSource = Me.esiste_file_PDV.Tables(0)
+                        Me.puntiDiVendita = New DataSet()
+                        sqlDA.Fill(puntiDiVendita, "PuntoDiVendita")
+                        LookUpEdit1.Properties.DataSource = Me.puntiDiVendita.Tables(0)
                         LookUpEdit1.Properties.DisplayMember = "Descrizione"
                         ' EditValue becomes the id_Pdv of the chosen row. If nothing is chosen it
                         ' is Nothing, and SimpleButton1 runs no command.
@@ -78,9 +78,7 @@ Public Class Form1
     ''' This method does not undo scripts that already ran.
     ''' </summary>
     Private Function EseguiQuerySqlAlterTable(ByRef _conDB As OleDb.OleDbConnection) As Boolean
-        Dim retVal As Boolean
-
-        Dim ftQuery As List(Of String) = New List(Of String) From {
+        Dim queryAlter As List(Of String) = New List(Of String) From {
             My.Resources.s0002BEGIN,
             My.Resources.s0003ALTERVar,
             My.Resources.s0004ALTERVat,
@@ -103,7 +101,7 @@ Public Class Form1
             My.Resources.s0022CommitTran
         }
 
-        For Each testo_dell_alter As String In ftQuery
+        For Each testo_dell_alter As String In queryAlter
             Using sqlTrans_Alter = New OleDb.OleDbCommand(testo_dell_alter, _conDB)
                 Try
                     sqlTrans_Alter.ExecuteNonQuery()
@@ -116,15 +114,13 @@ Public Class Form1
                 End Try
             End Using
         Next
-        retVal = True
-        Return retVal
+        Return True
     End Function
 
 
     Private Sub SimpleButton2_Click(sender As Object, e As EventArgs) Handles SimpleButton2.Click
 
-        Dim currentId As String = My.Resources.ordFileDB
-        Dim strConn As String = String.Format(My.Resources.providerJetOleDb4, ButtonEdit1.Text, currentId)
+        Dim strConn As String = String.Format(My.Resources.providerJetOleDb4, ButtonEdit1.Text, My.Resources.ordFileDB)
 
         Using sqlDBcat As New OleDb.OleDbConnection With {.ConnectionString = strConn}
             Try
@@ -135,33 +131,32 @@ Public Class Form1
                 End With
                 Exit Sub
             End Try
-            Dim ind_ScC As Boolean = EseguiQuerySqlAlterTable(sqlDBcat)
             ' The error has already been reported by the handler, so there is nothing more to
             ' show.
-            If Not ind_ScC Then Exit Sub
+            If Not EseguiQuerySqlAlterTable(sqlDBcat) Then Exit Sub
 
-            Using comEven = New OleDb.OleDbCommand(My.Resources.g001pdvSqlConStruzione, sqlDBcat)
-                Using daEven = New OleDb.OleDbDataAdapter(comEven)
-                    Using oDsEven As New DataSet()
-                        daEven.Fill(oDsEven, "PuntoDiVendita")
+            Using comPdv = New OleDb.OleDbCommand(My.Resources.g001pdvSqlConStruzione, sqlDBcat)
+                Using daPdv = New OleDb.OleDbDataAdapter(comPdv)
+                    Using dsPdv As New DataSet()
+                        daPdv.Fill(dsPdv, "PuntoDiVendita")
                         ' Exactly one row is required. With zero or several rows nothing is
                         ' written to the file or the database.
-                        If oDsEven.Tables(0).Rows.Count = 1 Then
+                        If dsPdv.Tables(0).Rows.Count = 1 Then
 
                             ' DirectCast needs a Guid column value. DBNull or any other type
                             ' throws InvalidCastException.
-                            Dim ID_Punto_di_vendita As Guid = DirectCast(oDsEven.Tables(0).Rows(0).Item("id_Pdv"), Guid)
+                            Dim ID_Punto_di_vendita As Guid = DirectCast(dsPdv.Tables(0).Rows(0).Item("id_Pdv"), Guid)
                             TextEdit1.Text = ID_Punto_di_vendita.ToString
-                            Dim checkGuid As Guid = Guid.NewGuid
+                            Dim idDB As Guid = Guid.NewGuid
                             ' Written anew, so that the id stands in the first line, which
                             ' Form1_Load reads. The file is written before the update below, so it
                             ' stays written even if the update fails.
-                            Using scrittore As IO.StreamWriter = My.Computer.FileSystem.OpenTextFileWriter(chiaveRegEditor, False)
+                            Using scrittore As IO.StreamWriter = My.Computer.FileSystem.OpenTextFileWriter(percorsoFileIni, False)
                                 scrittore.WriteLine(ID_Punto_di_vendita.ToString)
                                 scrittore.Close()
                             End Using
 
-                            Using comUPD = New OleDb.OleDbCommand(String.Format(My.Resources.updateIdDB, checkGuid))
+                            Using comUPD = New OleDb.OleDbCommand(String.Format(My.Resources.updateIdDB, idDB))
                                 comUPD.Connection = sqlDBcat
                                 ' The success message appears only when exactly one row changed.
                                 ' Any other count shows nothing.
