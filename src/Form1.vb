@@ -45,7 +45,7 @@ Public Class Form1
                 id_Pdv = New Guid(TextEdit3.Text)
             End Using
 
-            Dim sql_PDV As New OleDb.OleDbConnection(StringConnectionPdvNuovoCostruzioneStringaConnessiona())
+            Dim sql_PDV As New OleDb.OleDbConnection(ConStringOleDb_NEW())
 
             Try
                 sql_PDV.Open()
@@ -181,7 +181,7 @@ Public Class Form1
             DevExpress.XtraEditors.XtraMessageBox.Show(My.Resources.msgNessunPdvScelto)
             Exit Sub
         End If
-        Using conPdv As New OleDb.OleDbConnection(StringConnectionPdvNuovoCostruzioneStringaConnessiona())
+        Using conPdv As New OleDb.OleDbConnection(ConStringOleDb_NEW())
             conPdv.Open()
             ' Generated once, so all five commands below refer to the same value.
             Dim nuovoId As Guid = Guid.NewGuid()
@@ -261,18 +261,18 @@ Public Class Form1
         Return IO.Path.Combine(cartellaUscita(), "dataBase")
     End Function
 
-    Friend Shared Function ConStringProject_NEW() As String
+    Friend Shared Function PercorsoDatiLocali_NEW() As String
         Return IO.Path.Combine(cartellaUscitaAccess(), nomeFileDatiLocali_NEW())
     End Function
 
-    Friend Shared Function ConStringProject_NEW_PDV_nuovo() As String
-        Return DevExpress.Xpo.DB.AccessConnectionProvider.GetConnectionString(ConStringProject_NEW(), String.Empty, My.Resources.ordFileDB)
+    Friend Shared Function ConStringXpo_NEW() As String
+        Return DevExpress.Xpo.DB.AccessConnectionProvider.GetConnectionString(PercorsoDatiLocali_NEW(), String.Empty, My.Resources.ordFileDB)
     End Function
 
-    Friend Shared Function StringConnectionPdvNuovoCostruzioneStringaConnessiona() As String
-        ' Points to the same file as ConStringProject_NEW_PDV_nuovo, but as a Jet OLE DB string
+    Friend Shared Function ConStringOleDb_NEW() As String
+        ' Points to the same file as ConStringXpo_NEW, but as a Jet OLE DB string
         ' for OleDbConnection rather than an XPO string.
-        Return String.Format(My.Resources.providerJetOleDb4, ConStringProject_NEW(), My.Resources.ordFileDB)
+        Return String.Format(My.Resources.providerJetOleDb4, PercorsoDatiLocali_NEW(), My.Resources.ordFileDB)
     End Function
 
 End Class

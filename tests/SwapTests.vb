@@ -4,7 +4,7 @@ Public Class SwapTests
     Private ReadOnly current As Guid = Guid.NewGuid()
     Private ReadOnly chosen As Guid = Guid.NewGuid()
     Private ReadOnly third As Guid = Guid.NewGuid()
-    Private ReadOnly local As String = Form1.ConStringProject_NEW()
+    Private ReadOnly local As String = Form1.PercorsoDatiLocali_NEW()
 
     ''' <summary>
     ''' The current point of sale recorded from a shop database through the first tab, and the local
