@@ -120,7 +120,7 @@ Public Class Form1
 
     Private Sub SimpleButton2_Click(sender As Object, e As EventArgs) Handles SimpleButton2.Click
 
-        Dim strConn As String = String.Format(My.Resources.providerJetOleDb4, ButtonEdit1.Text, My.Resources.ordFileDB)
+        Dim strConn As String = String.Format(My.Resources.providerJetOleDb4, ButtonEdit1.Text, My.Resources.passwordFileDB)
 
         Using sqlDBcat As New OleDb.OleDbConnection With {.ConnectionString = strConn}
             Try
@@ -135,7 +135,7 @@ Public Class Form1
             ' show.
             If Not EseguiQuerySqlAlterTable(sqlDBcat) Then Exit Sub
 
-            Using comPdv = New OleDb.OleDbCommand(My.Resources.g001pdvSqlConStruzione, sqlDBcat)
+            Using comPdv = New OleDb.OleDbCommand(My.Resources.pdvSqlSelect, sqlDBcat)
                 Using daPdv = New OleDb.OleDbDataAdapter(comPdv)
                     Using dsPdv As New DataSet()
                         daPdv.Fill(dsPdv, "PuntoDiVendita")
@@ -161,13 +161,13 @@ Public Class Form1
                                 ' The success message appears only when exactly one row changed.
                                 ' Any other count shows nothing.
                                 If comUPD.ExecuteNonQuery = 1 Then
-                                    DevExpress.XtraEditors.XtraMessageBox.Show(My.Resources.operavieneCorrettamenteEseguitaEditorL,
+                                    DevExpress.XtraEditors.XtraMessageBox.Show(My.Resources.operazioneCorrettamenteEseguita,
                                                                                My.Resources.operazioneTerminata, MessageBoxButtons.OK,
                                                                                MessageBoxIcon.Information)
                                 End If
                             End Using
                         Else
-                            DevExpress.XtraEditors.XtraMessageBox.Show(My.Resources.nessunPdVvieneSpecificatoNeiFileL)
+                            DevExpress.XtraEditors.XtraMessageBox.Show(My.Resources.nessunPdvSpecificatoNelFile)
                         End If
                     End Using
                 End Using
@@ -240,7 +240,7 @@ Public Class Form1
     End Sub
 
     Private Sub ButtonEdit1_ButtonClick(sender As Object, e As DevExpress.XtraEditors.Controls.ButtonPressedEventArgs) Handles ButtonEdit1.ButtonClick
-        Using ofd As New OpenFileDialog() With {.Filter = My.Resources.pdvfileoFilter, .Multiselect = False}
+        Using ofd As New OpenFileDialog() With {.Filter = My.Resources.pdvFileFilter, .Multiselect = False}
             If ofd.ShowDialog(Me) = DialogResult.OK Then
                 ButtonEdit1.Text = ofd.FileName
             End If
@@ -266,13 +266,13 @@ Public Class Form1
     End Function
 
     Friend Shared Function ConStringXpo_NEW() As String
-        Return DevExpress.Xpo.DB.AccessConnectionProvider.GetConnectionString(PercorsoDatiLocali_NEW(), String.Empty, My.Resources.ordFileDB)
+        Return DevExpress.Xpo.DB.AccessConnectionProvider.GetConnectionString(PercorsoDatiLocali_NEW(), String.Empty, My.Resources.passwordFileDB)
     End Function
 
     Friend Shared Function ConStringOleDb_NEW() As String
         ' Points to the same file as ConStringXpo_NEW, but as a Jet OLE DB string
         ' for OleDbConnection rather than an XPO string.
-        Return String.Format(My.Resources.providerJetOleDb4, PercorsoDatiLocali_NEW(), My.Resources.ordFileDB)
+        Return String.Format(My.Resources.providerJetOleDb4, PercorsoDatiLocali_NEW(), My.Resources.passwordFileDB)
     End Function
 
 End Class

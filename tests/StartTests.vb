@@ -40,7 +40,7 @@ Public Class StartTests
                           dialog.Controls.OfType(Of ComboBox)().Single(Function(box) box.Text = "").Text = chosen
                           dialog.Controls.OfType(Of Button)().Single(Function(button) button.Text = "Open").PerformClick()
                       End Sub, Sub() form.ButtonEdit1.Controls.OfType(Of Button)().Single().PerformClick())
-            Assert.Equal(NegozioFacile_2_Sede_Modifica_Termid.My.Resources.pdvfileoFilter, filter)
+            Assert.Equal(NegozioFacile_2_Sede_Modifica_Termid.My.Resources.pdvFileFilter, filter)
             Assert.Equal(chosen, form.ButtonEdit1.Text)
         End Using
     End Sub

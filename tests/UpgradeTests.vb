@@ -9,7 +9,7 @@ Public Class UpgradeTests
         Dim database = NewDatabase(first)
         Using form As New Form1()
             form.Show()
-            Assert.Equal({NegozioFacile_2_Sede_Modifica_Termid.My.Resources.operazioneTerminata & ": " & NegozioFacile_2_Sede_Modifica_Termid.My.Resources.operavieneCorrettamenteEseguitaEditorL}, Upgrade(form, database))
+            Assert.Equal({NegozioFacile_2_Sede_Modifica_Termid.My.Resources.operazioneTerminata & ": " & NegozioFacile_2_Sede_Modifica_Termid.My.Resources.operazioneCorrettamenteEseguita}, Upgrade(form, database))
             Assert.Equal("15", Sql(database, "SELECT count(*) FROM sqlite_master AS t, pragma_table_info(t.name) AS c WHERE c.name = 'id_Pdv';"))
             Assert.Equal("1", Sql(database, "SELECT id_DB LIKE '{%}' FROM PuntoDiVendita;"))
             Assert.Equal(first.ToString(), form.TextEdit1.Text)
@@ -38,7 +38,7 @@ Public Class UpgradeTests
     Public Sub TwoPointsOfSaleAreRefused()
         Using form As New Form1()
             form.Show()
-            Assert.Equal({": " & NegozioFacile_2_Sede_Modifica_Termid.My.Resources.nessunPdVvieneSpecificatoNeiFileL}, Upgrade(form, NewDatabase(Guid.NewGuid(), Guid.NewGuid())))
+            Assert.Equal({": " & NegozioFacile_2_Sede_Modifica_Termid.My.Resources.nessunPdvSpecificatoNelFile}, Upgrade(form, NewDatabase(Guid.NewGuid(), Guid.NewGuid())))
             Assert.Null(SettingsFile())
         End Using
     End Sub

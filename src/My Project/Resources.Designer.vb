@@ -21,12 +21,6 @@ Namespace My.Resources
             End Get
         End Property
 
-        Friend ReadOnly Property g001pdvSqlConStruzione As String
-            Get
-                Return ResourceManager.GetString("g001pdvSqlConStruzione")
-            End Get
-        End Property
-
         Friend ReadOnly Property msgErrorePrimoComando As String
             Get
                 Return ResourceManager.GetString("msgErrorePrimoComando")
@@ -63,15 +57,15 @@ Namespace My.Resources
             End Get
         End Property
 
-        Friend ReadOnly Property nessunPdVvieneSpecificatoNeiFileL As String
+        Friend ReadOnly Property nessunPdvSpecificatoNelFile As String
             Get
-                Return ResourceManager.GetString("nessunPdVvieneSpecificatoNeiFileL")
+                Return ResourceManager.GetString("nessunPdvSpecificatoNelFile")
             End Get
         End Property
 
-        Friend ReadOnly Property operavieneCorrettamenteEseguitaEditorL As String
+        Friend ReadOnly Property operazioneCorrettamenteEseguita As String
             Get
-                Return ResourceManager.GetString("operavieneCorrettamenteEseguitaEditorL")
+                Return ResourceManager.GetString("operazioneCorrettamenteEseguita")
             End Get
         End Property
 
@@ -81,9 +75,15 @@ Namespace My.Resources
             End Get
         End Property
 
-        Friend ReadOnly Property ordFileDB As String
+        Friend ReadOnly Property passwordFileDB As String
             Get
-                Return ResourceManager.GetString("ordFileDB")
+                Return ResourceManager.GetString("passwordFileDB")
+            End Get
+        End Property
+
+        Friend ReadOnly Property pdvFileFilter As String
+            Get
+                Return ResourceManager.GetString("pdvFileFilter")
             End Get
         End Property
 
@@ -93,9 +93,9 @@ Namespace My.Resources
             End Get
         End Property
 
-        Friend ReadOnly Property pdvfileoFilter As String
+        Friend ReadOnly Property pdvSqlSelect As String
             Get
-                Return ResourceManager.GetString("pdvfileoFilter")
+                Return ResourceManager.GetString("pdvSqlSelect")
             End Get
         End Property
 
@@ -296,6 +296,5 @@ Namespace My.Resources
                 Return ResourceManager.GetString("updateIdDB")
             End Get
         End Property
-
     End Module
 End Namespace
